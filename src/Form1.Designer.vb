@@ -310,6 +310,7 @@ Partial Class Form1
         'LB1
         '
         Me.LB1.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.LB1.DisplayMember = "Name"
         Me.LB1.FormattingEnabled = True
         Me.LB1.Location = New System.Drawing.Point(184, 64)
         Me.LB1.Name = "LB1"
