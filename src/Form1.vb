@@ -27,12 +27,15 @@ Public Class Form1
         Me1_0 = 0
         Me1_1 = 0
 
-        While Not Data1.EndOfData
-            strSplit1 = Data1.ReadFields()
-            Me1_0 = strSplit1.Length
-            Me1_1 = Me1_1 + 1
-        End While
-        Data1.Close()
+        Try
+            While Not Data1.EndOfData
+                strSplit1 = Data1.ReadFields()
+                Me1_0 = strSplit1.Length
+                Me1_1 = Me1_1 + 1
+            End While
+        Finally
+            Data1.Close()
+        End Try
 
         ' The width comes from the field count of the last row, while the second pass writes four
         ' fields per row. Every row therefore needs at least four fields: a name, then three
@@ -47,15 +50,18 @@ Public Class Form1
         Data1 = New FileIO.TextFieldParser("Button_Data\color.txt", System.Text.Encoding.GetEncoding("Shift_JIS"))
         Data1.SetDelimiters(",")
 
-        While Not Data1.EndOfData
-            strSplit1 = Data1.ReadFields()
-            Memori1(0, Me2) = strSplit1(0)
-            Memori1(1, Me2) = strSplit1(1)
-            Memori1(2, Me2) = strSplit1(2)
-            Memori1(3, Me2) = strSplit1(3)
-            Me2 = Me2 + 1
-        End While
-        Data1.Close()
+        Try
+            While Not Data1.EndOfData
+                strSplit1 = Data1.ReadFields()
+                Memori1(0, Me2) = strSplit1(0)
+                Memori1(1, Me2) = strSplit1(1)
+                Memori1(2, Me2) = strSplit1(2)
+                Memori1(3, Me2) = strSplit1(3)
+                Me2 = Me2 + 1
+            End While
+        Finally
+            Data1.Close()
+        End Try
 
     End Sub
 
@@ -421,12 +427,15 @@ Public Class Form1
             Me1_1 = 0
             Me1_2 = 0
 
-            While Not Data1.EndOfData
-                strSplit1 = Data1.ReadFields()
-                Me1_1 = strSplit1.Length
-                Me1_2 = Me1_2 + 1
-            End While
-            Data1.Close()
+            Try
+                While Not Data1.EndOfData
+                    strSplit1 = Data1.ReadFields()
+                    Me1_1 = strSplit1.Length
+                    Me1_2 = Me1_2 + 1
+                End While
+            Finally
+                Data1.Close()
+            End Try
 
             Me1_1 = Me1_1 - 1
 
@@ -438,15 +447,18 @@ Public Class Form1
             Data1 = New FileIO.TextFieldParser(t1, System.Text.Encoding.GetEncoding("Shift_JIS"))
             Data1.SetDelimiters(",")
 
-            While Not Data1.EndOfData
-                strSplit1 = Data1.ReadFields()
-                Memori2(0, Me2) = strSplit1(0)
-                Memori2(1, Me2) = strSplit1(1)
-                Memori2(2, Me2) = strSplit1(2)
-                Memori2(3, Me2) = strSplit1(3)
-                Me2 = Me2 + 1
-            End While
-            Data1.Close()
+            Try
+                While Not Data1.EndOfData
+                    strSplit1 = Data1.ReadFields()
+                    Memori2(0, Me2) = strSplit1(0)
+                    Memori2(1, Me2) = strSplit1(1)
+                    Memori2(2, Me2) = strSplit1(2)
+                    Memori2(3, Me2) = strSplit1(3)
+                    Me2 = Me2 + 1
+                End While
+            Finally
+                Data1.Close()
+            End Try
             'プログラムのワード数表示
             Tx_M2c.Text = Me1_2 - 1
         End If
@@ -496,14 +508,25 @@ Public Class Form1
     Private Sub Timer2_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer2.Tick
 
         Dim Temp_C1 As String = Memori2(0, Me1_3)
-        ' The row count is read once per tick for the wrap check below.
+        ' The row count is read once per tick for the wrap checks below.
         Dim Temp_C2 As Integer = Me1_2
         Dim Temp_by11 As Byte
 
         '実行時間変更
         If Temp_C1 = "time" Then
-            Timer2.Interval = Memori2(1, Me1_3)
+            Try
+                Timer2.Interval = Memori2(1, Me1_3)
+            Catch ex As Exception
+                Bt_ST1.BackColor = Color.FromArgb(255, 192, 192)
+                Bt_ST1.ForeColor = Color.Black
+                Timer2.Enabled = False
+                MessageBox.Show(ex.Message, "エラー※")
+                Exit Sub
+            End Try
             Me1_3 = Me1_3 + 1
+            If Temp_C2 <= Me1_3 Then
+                Me1_3 = 1
+            End If
         End If
 
         '実行命令なし
@@ -549,7 +572,7 @@ Public Class Form1
         ' Steps run from row 1 up to the row count minus one, then wrap. With 5 rows the order is
         ' 1,2,3,4,1. Row 0 is never sent.
         Me1_3 = Me1_3 + 1
-        If Temp_C2 = Me1_3 Then
+        If Temp_C2 <= Me1_3 Then
             Me1_3 = 1
         End If
 
@@ -576,7 +599,7 @@ Public Class Form1
         'タイマー設定中
         If Bt_LEDset.BackColor = Color.Lime Then
             '点灯開始時間
-            If Time_NowX = Time_NowS Then
+            If Time_NowX = Time_NowS AndAlso SerialPort1.IsOpen Then
 
                 'バー操作での色設定はなしに
                 Timer1.Enabled = False

@@ -101,9 +101,9 @@ Public NotInheritable Class Panel
         Assert.True(Form.SerialPort1.IsOpen)
     End Sub
 
-    ''' <summary>Chooses the shipped program in the list, as a click does.</summary>
-    Public Sub ChooseProgram()
-        Form.LB1.SelectedIndex = Form.LB1.FindStringExact("sample.txt")
+    ''' <summary>Chooses a program in the list, the shipped one unless named, as a click does.</summary>
+    Public Sub ChooseProgram(Optional name As String = "sample.txt")
+        Form.LB1.SelectedIndex = Form.LB1.FindStringExact(name)
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose

@@ -152,6 +152,36 @@ Public Class SerialTests
         End Using
     End Sub
 
+    ''' <summary>A time row as the last row wraps to row 1; a time row of 0 ms stops the program with the error box.</summary>
+    <Fact>
+    Public Sub ProgramTimeRowAtTheEndWrapsAndAZeroOneStops()
+        Dim program = Path.Combine("Color_Data", "edge.txt")
+        Try
+            File.WriteAllLines(program, {"ADD,R,G,B", "225,10,0,0", "225,0,10,0", "time,100,0,0"})
+            Using panel As New Panel(line)
+                panel.OpenPort()
+                panel.ChooseProgram("edge.txt")
+                panel.Form.Bt_ST1.PerformClick()
+                Assert.True(panel.Pump(Function() panel.Frames.Count >= 4))
+                panel.Form.Bt_ST1.PerformClick()
+                Assert.Equal({"250,225,10,0,0", "250,225,0,10,0", "250,225,10,0,0", "250,225,0,10,0"}, panel.Frames.Take(4))
+                Assert.Empty(panel.Boxes)
+            End Using
+            File.WriteAllLines(program, {"ADD,R,G,B", "225,10,0,0", "time,0,0,0", "225,0,10,0"})
+            Using panel As New Panel(line)
+                panel.OpenPort()
+                panel.ChooseProgram("edge.txt")
+                panel.Form.Bt_ST1.PerformClick()
+                Assert.Equal({"250,225,10,0,0"}, panel.Wait(1.5))
+                Assert.Equal({"エラー※"}, panel.Boxes)
+                Assert.False(panel.Form.Timer2.Enabled)
+                Assert.Equal(Pink, panel.Form.Bt_ST1.BackColor)
+            End Using
+        Finally
+            File.Delete(program)
+        End Try
+    End Sub
+
     <Fact>
     Public Sub RunningProgramRefusesAnotherChoiceAndStopsWhenNoneIsChosen()
         Using panel As New Panel(line)
