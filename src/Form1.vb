@@ -139,12 +139,10 @@ Public Class Form1
         Tbox_T1Time.Text = 5
 
         Dim Temp1 As Integer
-        Dim Temp2 As Integer
         Temp1 = Tbox_T1Time.Text
         ' The text is in 10 ms units, so 5 gives a 50 ms interval. Non-numeric text throws, and
         ' Timer.Interval rejects 0.
-        Temp2 = 10 * Temp1
-        Timer1.Interval = Temp2
+        Timer1.Interval = 10 * Temp1
 
         'RTS制御
         SerialPort1.RtsEnable = True
@@ -179,19 +177,19 @@ Public Class Form1
     'トラックバーサンプル
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         '1Byte目
-        by1 = TBar1.Value.ToString
+        by1 = TBar1.Value
         ' OFF is 200 minus ON, matching the slider maximum of 200. A slider at 150 shows "ON = 150
         ' , OFF = 50".
         by2 = 200 - by1
         Tx_t1_1.Text = "ON = " & by1 & " , OFF = " & by2
 
         '2Byte目
-        by3 = TBar2.Value.ToString
+        by3 = TBar2.Value
         by4 = 200 - by3
         Tx_t1_2.Text = "ON = " & by3 & " , OFF = " & by4
 
         '3Byte目
-        by5 = TBar3.Value.ToString
+        by5 = TBar3.Value
         by6 = 200 - by5
         Tx_t1_3.Text = "ON = " & by5 & " , OFF = " & by6
 
@@ -201,10 +199,8 @@ Public Class Form1
     'トラックバーサンプル時間設定
     Private Sub Bt_Time1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Bt_Time1.Click
         Dim Temp1 As Integer
-        Dim Temp2 As Integer
         Temp1 = Tbox_T1Time.Text
-        Temp2 = 10 * Temp1
-        Timer1.Interval = Temp2
+        Timer1.Interval = 10 * Temp1
 
     End Sub
     'シリアルポート ボタン
@@ -342,8 +338,6 @@ Public Class Form1
         TextBox1.Text = ("250," & Temp_by10 & "," & by1 & "," & by3 & "," & by5)
         'シリアル通信
         Dim bytesData() As Byte
-        Dim offset As Integer
-        Dim howMany As Integer
 
         Try
             SerialPort1.Parity = Parity.None
@@ -355,9 +349,7 @@ Public Class Form1
             bytesData(2) = by1
             bytesData(3) = by3
             bytesData(4) = by5
-            offset = 0
-            howMany = bytesData.Length
-            SerialPort1.Write(bytesData, offset, howMany)
+            SerialPort1.Write(bytesData, 0, bytesData.Length)
 
         Catch ex As Exception
             ' Stopping Timer1 keeps a failing port from raising a message box on every tick.
@@ -508,8 +500,6 @@ Public Class Form1
     Private Sub Timer2_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer2.Tick
 
         Dim Temp_C1 As String = Memori2(0, Me1_3)
-        ' The row count is read once per tick for the wrap checks below.
-        Dim Temp_C2 As Integer = Me1_2
         Dim Temp_by11 As Byte
 
         '実行時間変更
@@ -524,7 +514,7 @@ Public Class Form1
                 Exit Sub
             End Try
             Me1_3 = Me1_3 + 1
-            If Temp_C2 <= Me1_3 Then
+            If Me1_2 <= Me1_3 Then
                 Me1_3 = 1
             End If
         End If
@@ -546,18 +536,14 @@ Public Class Form1
 
                 SerialPort1.Parity = Parity.None
                 Dim bytesData() As Byte
-                Dim offset As Integer
-                Dim howMany As Integer
                 ReDim bytesData(4)
                 bytesData(0) = 250
                 bytesData(1) = Temp_by11
                 bytesData(2) = by1
                 bytesData(3) = by3
                 bytesData(4) = by5
-                offset = 0
-                howMany = bytesData.Length
 
-                SerialPort1.Write(bytesData, offset, howMany)
+                SerialPort1.Write(bytesData, 0, bytesData.Length)
 
 
             Catch ex As Exception
@@ -572,7 +558,7 @@ Public Class Form1
         ' Steps run from row 1 up to the row count minus one, then wrap. With 5 rows the order is
         ' 1,2,3,4,1. Row 0 is never sent.
         Me1_3 = Me1_3 + 1
-        If Temp_C2 <= Me1_3 Then
+        If Me1_2 <= Me1_3 Then
             Me1_3 = 1
         End If
 
@@ -680,8 +666,6 @@ Public Class Form1
             Try
                 SerialPort1.Parity = Parity.None
                 Dim bytesData() As Byte
-                Dim offset As Integer
-                Dim howMany As Integer
                 ReDim bytesData(4)
                 bytesData(0) = 250
                 ' The off frame always uses address 225, whatever Tx_ADD1 holds.
@@ -689,9 +673,7 @@ Public Class Form1
                 bytesData(2) = 0
                 bytesData(3) = 0
                 bytesData(4) = 0
-                offset = 0
-                howMany = bytesData.Length
-                SerialPort1.Write(bytesData, offset, howMany)
+                SerialPort1.Write(bytesData, 0, bytesData.Length)
             Catch ex As Exception
                 MessageBox.Show(ex.Message, "エラー")
             End Try
