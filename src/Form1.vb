@@ -394,7 +394,7 @@ Public Class Form1
     Private Sub LB1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LB1.SelectedIndexChanged
         'プログラム実行中は選択不可
         If Bt_ST1.BackColor = Color.Lime Then
-            MsgBox("プログラムを停止してから選択して下さい", 0 + 0 + 0, "エラー")
+            MsgBox("プログラムを停止してから選択して下さい", MsgBoxStyle.OkOnly, "エラー")
         Else
             '実行ファイル設定
             SetPG = LB1.Text
@@ -461,7 +461,7 @@ Public Class Form1
 
         '選択項目がない場合－＞中止
         If LB1.SelectedIndex = -1 Then
-            MsgBox("実行するプログラムを選択して下さい", 0 + 0 + 0, "エラー")
+            MsgBox("実行するプログラムを選択して下さい", MsgBoxStyle.OkOnly, "エラー")
             ' With nothing selected, a running program is stopped rather than left going.
             If Bt_ST1.BackColor = Color.Lime Then
                 Bt_ST1.BackColor = Color.FromArgb(255, 192, 192)
@@ -636,7 +636,7 @@ Public Class Form1
 
         '選択項目がない場合－＞中止
         If LB1.SelectedIndex = -1 Then
-            MsgBox("実行するプログラムを選択して下さい", 0 + 0 + 0, "エラー")
+            MsgBox("実行するプログラムを選択して下さい", MsgBoxStyle.OkOnly, "エラー")
 
             Exit Sub
         End If
