@@ -407,32 +407,31 @@ Public Class Form1
 
             'ファイル取得１
             Dim strSplit1() As String
-            ' This local hides the field of the same name. Only Me1_2, the row count, is kept for
-            ' Timer2.
-            Dim Me1_1 As Integer
+            ' Only Me1_2, the row count, is kept for Timer2.
+            Dim Me1_0 As Integer
 
             Dim Data1 As FileIO.TextFieldParser
             Data1 = New FileIO.TextFieldParser(t1, System.Text.Encoding.GetEncoding("Shift_JIS"))
 
             Data1.SetDelimiters(",")
 
-            Me1_1 = 0
+            Me1_0 = 0
             Me1_2 = 0
 
             Try
                 While Not Data1.EndOfData
                     strSplit1 = Data1.ReadFields()
-                    Me1_1 = strSplit1.Length
+                    Me1_0 = strSplit1.Length
                     Me1_2 = Me1_2 + 1
                 End While
             Finally
                 Data1.Close()
             End Try
 
-            Me1_1 = Me1_1 - 1
+            Me1_0 = Me1_0 - 1
 
             'ファイル取得２
-            ReDim Memori2(Me1_1, Me1_2)
+            ReDim Memori2(Me1_0, Me1_2)
             Dim Me2 As Integer
             Me2 = 0
 
@@ -579,13 +578,13 @@ Public Class Form1
         Time_NowX = Time_NowX.PadLeft(8, "0")
         Tx_Time.Text = Time_NowX
 
-        Dim Time_NowS As String = Tx_STime.Text
-        Dim Time_NowE As String = Tx_ETime.Text
+        Dim Time_Start As String = Tx_STime.Text
+        Dim Time_End As String = Tx_ETime.Text
 
         'タイマー設定中
         If Bt_LEDset.BackColor = Color.Lime Then
             '点灯開始時間
-            If Time_NowX = Time_NowS AndAlso SerialPort1.IsOpen Then
+            If Time_NowX = Time_Start AndAlso SerialPort1.IsOpen Then
 
                 'バー操作での色設定はなしに
                 Timer1.Enabled = False
@@ -596,7 +595,7 @@ Public Class Form1
                 Bt_ST1.BackColor = Color.Lime
                 Timer2.Enabled = True
                 '消灯開始時間
-            ElseIf Time_NowX = Time_NowE Then
+            ElseIf Time_NowX = Time_End Then
                 Timer2.Enabled = False
                 Bt_ST1.BackColor = Color.FromArgb(255, 192, 192)
                 '実行中のLEDを消灯
@@ -609,7 +608,7 @@ Public Class Form1
             ' program is left alone.
             If Button1.BackColor = Color.Lime Then
 
-                If Time_NowX = Time_NowE Then
+                If Time_NowX = Time_End Then
 
                     Timer1.Enabled = False
                     Button1.BackColor = Color.FromArgb(255, 192, 192)
